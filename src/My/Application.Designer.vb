@@ -1,0 +1,9 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My
+    
+    Friend Class Application
+    End Class
+End Namespace
