@@ -1,4 +1,4 @@
-Imports LIBS = SerialWatcherApp.Libraries
+Imports LIBS = SerialWatcherApp.LIBS
 Imports System.ComponentModel
 Imports System
 Imports System.IO.Ports

@@ -4,6 +4,9 @@ Option Explicit On
 
 Namespace My
     
-    Friend Class Application
+    Partial Friend Class MyApplication
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.SerialWatcherApp.FormSerialWatchDecoder
+        End Sub
     End Class
 End Namespace
