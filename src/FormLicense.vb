@@ -110,7 +110,7 @@ Public Class FormLicense
 
     Private Sub ButtonRequestLicense_Click(sender As Object, e As EventArgs) Handles ButtonRequestLicense.Click
         ' Modal, so this form waits until the request form is closed.
-        FormLicenseRequest.ShowDialog()
+        Forms.FormLicenseRequest.ShowDialog()
     End Sub
 
     Private Sub ButtonDeleteLicense_Click(sender As Object, e As EventArgs) Handles ButtonDeleteLicense.Click

@@ -477,13 +477,13 @@ Partial Public Class FormSerialWatchDecoder
     'FUNCTION SETTINGS
     '---------------------------------------------------------------------------
     Private Sub ButtonSettings_Click(sender As Object, e As EventArgs) Handles ButtonSettings.Click
-        FormSettings.ShowDialog()
+        Forms.FormSettings.ShowDialog()
     End Sub
     '---------------------------------------------------------------------------
     'FUNCTION ADVANCED MONITOR
     '---------------------------------------------------------------------------
     Private Sub ButtonAdvMonitor_Click(sender As Object, e As EventArgs) Handles ButtonAdvMonitor.Click
-        FormAdvancedMonitor.ShowDialog()
+        Forms.FormAdvancedMonitor.ShowDialog()
     End Sub
     '---------------------------------------------------------------------------
     'FUNCTION PAUSE
@@ -511,7 +511,7 @@ Partial Public Class FormSerialWatchDecoder
     'FUNTION ABOUT
     '---------------------------------------------------------------------------
     Private Sub ButtonAbout_Click(sender As Object, e As EventArgs) Handles ButtonAbout.Click
-        AboutBox.ShowDialog()
+        Forms.AboutBox.ShowDialog()
     End Sub
     '---------------------------------------------------------------------------
     'FUNCTION APPLICATION RESTART
@@ -579,6 +579,102 @@ Partial Public Class FormSerialWatchDecoder
         ' Every other key, including letters, the minus sign and a fourth digit with no selection,
         ' is rejected.
         e.Handled = True
+    End Sub
+
+    Private Sub EditForce_Int_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, 6, True, False) 'minimum value -32768
+    End Sub
+
+    Private Sub EditForce_UnsignedInt_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, 5, False, False) 'maximum value 65535
+    End Sub
+
+    Private Sub EditForce_Long_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, 11, True, False) 'minimum value -2147483648
+    End Sub
+
+    Private Sub EditForce_UnsignedLong_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, 10, False, False) 'maximum value 4294967295
+    End Sub
+
+    Private Sub EditForce_Float_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, FLOATLENGHT, True, True)
+    End Sub
+
+    Private Sub EditForce_Char_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, 1, False, False, True)
+    End Sub
+
+    Private Sub EditForce_AChar_KeyPress(sender As Object, e As KeyPressEventArgs)
+        Sub_EditForceKeyPress(sender, e, MAX_EDIT_ACHAR, False, False, True)
+    End Sub
+
+    ''' <summary>
+    ''' The rule of EditForce_Byte_KeyPress for every force box: backspace passes; a key passes while
+    ''' the text is shorter than MaxLength, or when it replaces a selection; no digit goes in front
+    ''' of a minus sign. Signed allows one minus sign at the start, DecimalPoint one ".", AnyChar
+    ''' every character.
+    ''' </summary>
+    Private Sub Sub_EditForceKeyPress(sender As Object, e As KeyPressEventArgs, MaxLength As Integer, Signed As Boolean, DecimalPoint As Boolean, Optional AnyChar As Boolean = False)
+        If Convert.ToInt32(e.KeyChar) = 8 Then
+            e.Handled = False
+            Return
+        End If
+        Dim Fits As Boolean = sender.Text.Length < MaxLength
+        Dim BehindMinus As Boolean = sender.Text.IndexOf("-") = -1 Or sender.SelectionStart <> 0
+        Dim Selected As Boolean = sender.SelectionLength > 0
+        If AnyChar Then
+            e.Handled = Not (Fits Or Selected)
+        ElseIf Char.IsDigit(e.KeyChar) Then
+            e.Handled = Not ((Fits And BehindMinus) Or Selected)
+        ElseIf e.KeyChar = "-" Then
+            e.Handled = Not (Signed And (Fits Or Selected) And sender.SelectionStart = 0 And sender.Text.IndexOf("-") = -1)
+        ElseIf e.KeyChar = "." Then
+            e.Handled = Not (DecimalPoint And (Fits Or Selected) And BehindMinus And sender.Text.IndexOf(".") = -1)
+        Else
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub EditForce_Byte_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_Int_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_UnsignedInt_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_Long_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_UnsignedLong_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_Float_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_Char_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    Private Sub EditForce_AChar_KeyDown(sender As Object, e As KeyEventArgs)
+        Sub_EditForceKeyDown(e)
+    End Sub
+
+    ''' <summary>
+    ''' KeyPress never sees pasted text, so pasting (Ctrl+V, Shift+Insert) is stopped here.
+    ''' </summary>
+    Private Sub Sub_EditForceKeyDown(e As KeyEventArgs)
+        If (e.Control And e.KeyCode = Keys.V) Or (e.Shift And e.KeyCode = Keys.Insert) Then
+            e.SuppressKeyPress = True
+        End If
     End Sub
 
 End Class

@@ -146,6 +146,17 @@ Partial Public Class FormSerialWatchDecoder
         End Select
     End Sub
 
+    ''' <summary>
+    ''' The typed float held to what the board's float can hold, as text with "." as the decimal
+    ''' mark; text that is no number, such as "-", gives "0".
+    ''' </summary>
+    Private Function Sub_calcfloatlim(text As String) As String
+        Dim value As Double
+        If Not Double.TryParse(text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, value) Then Return "0"
+        Common.Limits(value, -3.4028235E+38, 3.4028235E+38)
+        Return value.ToString(Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     ' *********************************************************************************
     ' **************************	SUB: "Sub_MouseEvents"	 *************************
     ' *********************************************************************************
