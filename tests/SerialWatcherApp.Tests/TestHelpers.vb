@@ -1,0 +1,101 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Sets up the program's forms as its Load does, reaches Private members by reflection, and
+''' answers the message boxes and file dialogs a job opens.
+''' </summary>
+Public Module TestHelpers
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    Public Function GetField(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, Flags).GetValue(target)
+    End Function
+
+    Public Sub SetField(target As Object, name As String, value As Object)
+        target.GetType().GetField(name, Flags).SetValue(target, value)
+    End Sub
+
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Flags).Invoke(target, args)
+    End Function
+
+    ''' <summary>
+    ''' A fresh working folder, so config.info, commands.txt and license.swalic start absent.
+    ''' </summary>
+    Public Function NewWorkFolder() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "swa-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Environment.CurrentDirectory = folder
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' The main form with what its Load sets up, without Load's message boxes: default settings,
+    ''' the element table, the error flags, the counters and the licence state (demo mode). The
+    ''' shared timers are stopped: the tests drive the main loop themselves.
+    ''' </summary>
+    Public Function NewMainForm() As FormSerialWatchDecoder
+        NewWorkFolder()
+        For Each t In {LIBS.BaseOfTime.T_10ms, LIBS.BaseOfTime.T_25ms, LIBS.BaseOfTime.T_50ms, LIBS.BaseOfTime.T_100ms, LIBS.BaseOfTime.T_200ms, LIBS.BaseOfTime.T_500ms, LIBS.BaseOfTime.T_1s}
+            t.Stop()
+        Next
+        Settings.Active = New cSettings()
+        Settings.Active.LoadDefaultSettingsGeneral()
+        Settings.Active.LoadDefaultSettingsDecoder()
+        Settings.Active.LoadDefaultSettingsEncoder()
+        GlobalVar.FlagPauseApplicationInternal = False
+        GlobalVar.FlagPauseApplicationExternal = False
+        GlobalVar.ErrorScanDetected = False
+        GlobalVar.ErrorOpenPortDetected = False
+        GlobalVar.SerialData = ""
+        Release.license.LoadDataFromLicenseFile()
+        Dim form As New FormSerialWatchDecoder()
+        Dim elements As cRxElement() = GetField(form, "ArrayElements")
+        For i = 0 To elements.Length - 1
+            elements(i) = New cRxElement
+        Next
+        SetField(form, "ArduinoErrors", New cArduinoErrors)
+        SetField(form, "ElementsStat", New cElementsStat)
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Runs a job on this thread while a timer of the same thread answers each message box it
+    ''' opens with answer, and each file dialog with file (Cancel when file is Nothing). Returns
+    ''' the message boxes' texts.
+    ''' </summary>
+    Public Function Answering(job As Action, Optional answer As DialogResult = DialogResult.OK, Optional file As String = Nothing) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If Not open.Visible Then Continue For
+                    If open.GetType().Name = "MessageBoxForm" Then
+                        texts.Add(GetField(open, "msgbox_text"))
+                        open.DialogResult = answer
+                    ElseIf open.GetType().Name = "DialogForm" Then
+                        Dim dialog = GetField(open, "owner")
+                        If file Is Nothing Then
+                            GetField(dialog, "cancelButton").PerformClick()
+                        Else
+                            GetField(dialog, "fileNameComboBox").Text = file
+                            GetField(dialog, "openSaveButton").PerformClick()
+                        End If
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            job()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return texts
+    End Function
+
+End Module
