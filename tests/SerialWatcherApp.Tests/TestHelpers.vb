@@ -65,9 +65,9 @@ Public Module TestHelpers
     ''' <summary>
     ''' Runs a job on this thread while a timer of the same thread answers each message box it
     ''' opens with answer, and each file dialog with file (Cancel when file is Nothing). Returns
-    ''' the message boxes' texts.
+    ''' the message boxes' texts. Any other modal form it shows is handed to dialog, which closes it.
     ''' </summary>
-    Public Function Answering(job As Action, Optional answer As DialogResult = DialogResult.OK, Optional file As String = Nothing) As List(Of String)
+    Public Function Answering(job As Action, Optional answer As DialogResult = DialogResult.OK, Optional file As String = Nothing, Optional dialog As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim timer As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick,
@@ -78,13 +78,15 @@ Public Module TestHelpers
                         texts.Add(GetField(open, "msgbox_text"))
                         open.DialogResult = answer
                     ElseIf open.GetType().Name = "DialogForm" Then
-                        Dim dialog = GetField(open, "owner")
+                        Dim fileDialog = GetField(open, "owner")
                         If file Is Nothing Then
-                            GetField(dialog, "cancelButton").PerformClick()
+                            GetField(fileDialog, "cancelButton").PerformClick()
                         Else
-                            GetField(dialog, "fileNameComboBox").Text = file
-                            GetField(dialog, "openSaveButton").PerformClick()
+                            GetField(fileDialog, "fileNameComboBox").Text = file
+                            GetField(fileDialog, "openSaveButton").PerformClick()
                         End If
+                    ElseIf open.Modal AndAlso dialog IsNot Nothing Then
+                        dialog(open)
                     End If
                 Next
             End Sub
@@ -97,5 +99,81 @@ Public Module TestHelpers
         End Try
         Return texts
     End Function
+
+End Module
+
+''' <summary>
+''' The board's end of the pseudo-terminal pair that tests/run.sh makes (BOARD_TTY): what the
+''' program writes to its port is collected here, and frames are sent from here.
+''' </summary>
+Public Module BoardEnd
+
+    Public Const ProgramPort As String = "/dev/ttyUSB0"
+    Private ReadOnly Received As New Text.StringBuilder
+    Private Output As FileStream
+
+    Private Sub Connect()
+        If Output IsNot Nothing Then Return
+        Dim device = Environment.GetEnvironmentVariable("BOARD_TTY")
+        Output = New FileStream(device, FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
+        Dim input As New FileStream(device, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+        Dim reader As New Threading.Thread(
+            Sub()
+                Dim buffer(255) As Byte
+                Do
+                    Dim count = input.Read(buffer, 0, buffer.Length)
+                    SyncLock Received
+                        Received.Append(Text.Encoding.ASCII.GetString(buffer, 0, count))
+                    End SyncLock
+                Loop
+            End Sub) With {.IsBackground = True}
+        reader.Start()
+    End Sub
+
+    Public Sub Send(frame As String)
+        Connect()
+        Dim bytes = Text.Encoding.ASCII.GetBytes(frame)
+        Output.Write(bytes, 0, bytes.Length)
+        Output.Flush()
+    End Sub
+
+    ''' <summary>
+    ''' Forgets what was received so far.
+    ''' </summary>
+    Public Sub Clear()
+        Connect()
+        Threading.Thread.Sleep(200)
+        SyncLock Received
+            Received.Clear()
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' What the program has written since Clear, once it holds count times the text ending (or
+    ''' after 3 s).
+    ''' </summary>
+    Public Function ReceivedText(Optional ending As String = ">", Optional count As Integer = 1) As String
+        Dim until = DateTime.Now.AddSeconds(3)
+        Do
+            SyncLock Received
+                Dim text = Received.ToString()
+                If text.Split({ending}, StringSplitOptions.None).Length > count OrElse DateTime.Now > until Then Return text
+            End SyncLock
+            Threading.Thread.Sleep(20)
+        Loop
+    End Function
+
+    ''' <summary>
+    ''' Opens the program's port as its scan does once the user has chosen it.
+    ''' </summary>
+    Public Sub OpenPort(form As FormSerialWatchDecoder)
+        Connect()
+        SetField(form, "SelectedSerialPort", ProgramPort)
+        SetField(form, "CfgDataIsCorrect", True)
+        SetField(form, "SerialPortClosed1s", True)
+        CallPrivate(form, "Sub_ScanSerial")
+        Assert.True(form.SerialPort.IsOpen)
+        form.SerialPort.DiscardInBuffer()
+    End Sub
 
 End Module
