@@ -10,12 +10,20 @@ Public Module TestHelpers
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
+    Private Function FindField(target As Object, name As String) As FieldInfo
+        Dim type = target.GetType()
+        While type.GetField(name, Flags) Is Nothing
+            type = type.BaseType
+        End While
+        Return type.GetField(name, Flags)
+    End Function
+
     Public Function GetField(target As Object, name As String) As Object
-        Return target.GetType().GetField(name, Flags).GetValue(target)
+        Return FindField(target, name).GetValue(target)
     End Function
 
     Public Sub SetField(target As Object, name As String, value As Object)
-        target.GetType().GetField(name, Flags).SetValue(target, value)
+        FindField(target, name).SetValue(target, value)
     End Sub
 
     Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
