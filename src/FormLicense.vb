@@ -99,7 +99,10 @@ Public Class FormLicense
                 If (File.Exists(myOpenFileDialog.FileName)) Then
                     System.IO.File.Copy(myOpenFileDialog.FileName, license.licensefilename)
 
-                    ' Restart relaunches the application with the copied file in place.
+                    ' Restart relaunches the application with the copied file in place. This
+                    ' dialog is closed first: under Mono the Exit inside Restart would end only its
+                    ' modal loop and leave this instance running.
+                    Me.Close()
                     System.Windows.Forms.Application.Restart()
                 Else
                     MsgBox("error in loading license, try again")
@@ -119,7 +122,9 @@ Public Class FormLicense
             If (File.Exists(license.licensefilename)) Then
                 File.Delete(license.licensefilename)
             End If
-            ' The restart runs even when no license file was found.
+            ' The restart runs even when no license file was found. This dialog is closed
+            ' first, as in ButtonActivateLicense_Click, so that this instance ends.
+            Me.Close()
             System.Windows.Forms.Application.Restart()
         End If
     End Sub

@@ -141,6 +141,7 @@ Public Class LicenceDialogTests
             Dim restart = Assert.Throws(Of Reflection.TargetInvocationException)(
                 Sub() Answering(Sub() CallPrivate(form, "ButtonDeleteLicense_Click", form, EventArgs.Empty), DialogResult.Yes))
             Assert.IsType(Of NotSupportedException)(restart.InnerException)
+            Assert.True(form.IsDisposed)
         End Using
         Assert.False(File.Exists("license.swalic"))
     End Sub
