@@ -18,4 +18,7 @@ mono "$here/build/board/Board.exe" "$here/build/board-tty" &
 board_pid=$!
 
 cd "$here/run"
-LD_PRELOAD="$here/build/modemlines.so" MONO_IOMAP=all mono "$here/build/app/SerialWatcherApp.exe"
+LD_PRELOAD="$here/build/modemlines.so" MONO_IOMAP=all SWA_STARTED_BY=$$ mono "$here/build/app/SerialWatcherApp.exe"
+# A restart (Restart Application, loading or deleting the licence) ends the program and starts a
+# new one with the same environment; the board and the port stay until the last of them exits.
+while grep -qsxzF "SWA_STARTED_BY=$$" /proc/[0-9]*/environ; do sleep 1; done
