@@ -1,8 +1,9 @@
 ' Stand-in for the embedded board that the program watches (the real one is a device on a serial
 ' port). It reads its variables from a text file, one record a line in the stream's own form
 ' (type code and id; name; value; read-only;), or one error code a line; writes them all as one
-' frame with the default decoder codes every 300 ms to its end of a serial line; and takes the
-' program's force frames (<type:id:value>), setting the value of the variable of that type and id.
+' frame with the default decoder codes, frame after frame, to its end of a serial line at the pace
+' of the program's default 115200 baud (11 bytes, then a 1 ms pause); and takes the program's force
+' frames (<type:id:value>), setting the value of the variable of that type and id.
 Module Board
 
     ' Encoder type letter -> decoder type code, as in the program's default settings.
@@ -59,9 +60,11 @@ Module Board
     Private Sub SendFrames(output As FileStream)
         Do
             Dim bytes = Encoding.ASCII.GetBytes(Frame())
-            output.Write(bytes, 0, bytes.Length)
-            output.Flush()
-            Thread.Sleep(300)
+            For start = 0 To bytes.Length - 1 Step 11
+                output.Write(bytes, start, Math.Min(11, bytes.Length - start))
+                output.Flush()
+                Thread.Sleep(1)
+            Next
         Loop
     End Sub
 
