@@ -120,6 +120,8 @@ Public Class LicenceDialogTests
         NewMainForm()
         Dim request = Path.GetFullPath("request.swareq")
         Using form = NewRequest("Mario", "mario@rossi.example")
+            ' Mono's dialog starts in ~/Desktop, missing on a new machine, and refuses to save there.
+            DirectCast(GetField(form, "mySaveFileDialog"), SaveFileDialog).InitialDirectory = Path.GetDirectoryName(request)
             Dim shown = Answering(Sub() CallPrivate(form, "ButtonGenerateLicenseRequest_Click", form, EventArgs.Empty), file:=request)
             Assert.StartsWith("License request file has been generated", shown(0))
             Assert.Equal("Save license data Succesfull!", shown(1))
