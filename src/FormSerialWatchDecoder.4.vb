@@ -839,10 +839,10 @@ Partial Public Class FormSerialWatchDecoder
                                                ADV_VISU_SPLT_THRESHOLD)
             ' j is reused here as a character position, not an element index. The text holds more
             ' line breaks than the threshold, so that occurrence exists. TextBox2 gets everything
-            ' before position j, and TextBox3 gets everything from j on. For example, with a
-            ' threshold of 3, five entries, and j at the start of the third line break, three
-            ' lines go to TextBox2. TextBox3 then starts with that line break, followed by the
-            ' other two lines.
+            ' before position j, and TextBox3 gets everything from j on. Occurrences count from
+            ' zero: with a threshold of 3, five entries, and j at the start of the fourth line
+            ' break, four lines go to TextBox2. TextBox3 then starts with that line break, followed
+            ' by the last line.
             Forms.FormAdvancedMonitor.TextBox2.Text = sTempDataRx.Substring(0, j)
             Forms.FormAdvancedMonitor.TextBox3.Text = sTempDataRx.Substring(j)
         End If

@@ -40,17 +40,19 @@ Public Class _cCommonLibs
         Dim index As Integer = 0
         While occurrencesfound <= OccurrenceNumber
             If AuxString.IndexOf(Value) = -1 Then Return -1
-            index = index + AuxString.IndexOf(Value) + 1
+            index = index + AuxString.IndexOf(Value)
             AuxString = StringDeleteBefore(AuxString, Value, True)
-            index = index + 1
+            index = index + Value.Length
             occurrencesfound += 1
         End While
 
-        Return index
+        ' index is just past the last occurrence found; its start is Value.Length before that.
+        Return index - Value.Length
     End Function
 
     Public Function StringDeleteBetween(ByVal InputString As String, ByVal Value1 As String, ByVal Value2 As String, ByVal CutAlsoValue As Boolean) As String
         Dim index As Integer = InputString.IndexOf(Value1)
+        If index = -1 Then Return InputString ' no character found
         Dim str1 As String = InputString.Substring(0, index)
         Dim str2 As String = StringDeleteBefore(InputString, Value1, False)
         Dim index2 As Integer = str2.IndexOf(Value2)

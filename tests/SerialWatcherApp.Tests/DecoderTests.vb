@@ -74,6 +74,17 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
+    Public Sub J9_MonitorSplitsALongRecordListAtALineBreak()
+        Using form = NewMainForm()
+            Dim records = Enumerable.Range(0, 50).Select(Function(i) "gg" & i & ";aa" & i & ";v" & i & ";1;0;'").ToArray()
+            CallPrivate(form, "Sub_DecoderWatchStream", String.Concat(records))
+            Dim monitor As FormAdvancedMonitor = Forms.FormAdvancedMonitor
+            Assert.Equal(String.Join(vbNewLine, records.Take(49)), monitor.TextBox2.Text)
+            Assert.Equal(vbNewLine & records(49) & vbNewLine, monitor.TextBox3.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J9_MonitorOpenedByItsButtonHoldsTheDecodedRecords()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;aa1;led;1;0;'gg1;ac2;speed;123;0;'")
