@@ -355,7 +355,7 @@ Partial Public Class FormSerialWatchDecoder
                             ' data serial is complete retstart and stop stream check timer
                             Timer.t1._Restart()
                             ' Stopping t1 after a full frame disarms the timeout until a later
-                            ' start marker or a port reopen restarts it.
+                            ' read, or a port reopen, starts it again.
                             Timer.t1._Stop()
 
                             ' Loops until no end marker is left in the buffer, so every complete
@@ -374,6 +374,10 @@ Partial Public Class FormSerialWatchDecoder
 
                             GlobalVar.ProgressBarGoingOn = True
                         End If
+                    Else
+                        ' Text with no start marker arms the timeout again if a complete frame
+                        ' stopped it, so text that never frames is dropped with the port on timeout.
+                        Timer.t1._Start()
                     End If
                 End If
 

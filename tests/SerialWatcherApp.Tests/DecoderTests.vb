@@ -74,6 +74,32 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
+    Public Sub J5_TextThatNeverFramesAfterAFrameTimesOutAndIsDropped()
+        Using form = NewMainForm()
+            Settings.Active.General.TimeOutWatchTableStreamNotDetected = 1
+            Timer.t1._Stop()
+            CallPrivate(form, "Sub_AlwaysRunning")
+            OpenPort(form)
+            Dim stat As cElementsStat = GetField(form, "ElementsStat")
+            Send(Frame)
+            Dim until = DateTime.Now.AddSeconds(3)
+            While stat.nTotal = 0 And DateTime.Now < until
+                CallPrivate(form, "Sub_ScanSerial")
+                Threading.Thread.Sleep(50)
+            End While
+            Assert.Equal(4, stat.nTotal)
+            until = DateTime.Now.AddSeconds(5)
+            While Not GlobalVar.ErrorScanDetected And DateTime.Now < until
+                Send("#~garbage~#")
+                CallPrivate(form, "Sub_ScanSerial")
+                Threading.Thread.Sleep(100)
+            End While
+            Assert.True(GlobalVar.ErrorScanDetected)
+            Assert.Equal("", GlobalVar.SerialData)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J9_MonitorSplitsALongRecordListAtALineBreak()
         Using form = NewMainForm()
             Dim records = Enumerable.Range(0, 50).Select(Function(i) "gg" & i & ";aa" & i & ";v" & i & ";1;0;'").ToArray()
