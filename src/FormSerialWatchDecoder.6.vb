@@ -438,9 +438,10 @@ Partial Public Class FormSerialWatchDecoder
                         ' session is not decoded with new data.
                         SerialData = ""
                     Catch ex As Exception
-                        ' Every exception from Open is reported as the port being in use. The
-                        ' function still returns True after this message.
+                        ' Every exception from Open is reported as the port being in use, and the
+                        ' port is not open.
                         Label6.Text = "COM Port already in use"
+                        Return False
                     End Try
                 Else
                     Label6.Text = ""

@@ -100,6 +100,25 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
+    Public Sub J5_PortThatFailsToOpenShowsTheWiringError()
+        Using form = NewMainForm()
+            ' The pseudo-terminal takes no custom baud rate, so Open throws.
+            Settings.Active.General.BaudRate = 12345
+            CallPrivate(form, "Sub_ScanSerialPorts")
+            form.ComboBoxPortNames.Text = ProgramPort
+            Dim until = DateTime.Now.AddSeconds(4)
+            While form.Label3.Text <> "Open COM port error: check wiring" And DateTime.Now < until
+                CallPrivate(form, "Sub_AlwaysRunning")
+                CallPrivate(form, "Sub_ScanSerial")
+                Threading.Thread.Sleep(100)
+            End While
+            Assert.False(form.SerialPort.IsOpen)
+            Assert.True(GlobalVar.ErrorOpenPortDetected)
+            Assert.Equal("Open COM port error: check wiring", form.Label3.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J9_MonitorSplitsALongRecordListAtALineBreak()
         Using form = NewMainForm()
             Dim records = Enumerable.Range(0, 50).Select(Function(i) "gg" & i & ";aa" & i & ";v" & i & ";1;0;'").ToArray()
