@@ -50,9 +50,11 @@ Partial Public Class FormSerialWatchDecoder
                     ' the text box itself, so the box shows what was sent. For example, 300
                     ' becomes 255.
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
-                        ' Clamped to the 8-bit unsigned range 0..255.
-                        If Convert.ToInt32(ArrayElements(i).ForceEditTextBox.Text) > 255 Then ArrayElements(i).ForceEditTextBox.Text = "255"
-                        If Convert.ToInt32(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
+                        ' Clamped to the 8-bit unsigned range 0..255, then rounded to a whole
+                        ' number. CDbl reads any number IsNumeric accepts, such as a pasted "1.5".
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 255 Then ArrayElements(i).ForceEditTextBox.Text = "255"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
+                        ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
                         SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamByte & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
@@ -64,8 +66,9 @@ Partial Public Class FormSerialWatchDecoder
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
                         ' Clamped to the 16-bit signed range -32768..32767.
-                        If Convert.ToInt32(ArrayElements(i).ForceEditTextBox.Text) > 32767 Then ArrayElements(i).ForceEditTextBox.Text = "32767"
-                        If Convert.ToInt32(ArrayElements(i).ForceEditTextBox.Text) < -32768 Then ArrayElements(i).ForceEditTextBox.Text = "-32768"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 32767 Then ArrayElements(i).ForceEditTextBox.Text = "32767"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) < -32768 Then ArrayElements(i).ForceEditTextBox.Text = "-32768"
+                        ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
                         SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamInt & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
@@ -77,8 +80,9 @@ Partial Public Class FormSerialWatchDecoder
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
                         ' Clamped to the 16-bit unsigned range 0..65535.
-                        If Convert.ToInt32(ArrayElements(i).ForceEditTextBox.Text) > 65535 Then ArrayElements(i).ForceEditTextBox.Text = "65535"
-                        If Convert.ToInt32(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 65535 Then ArrayElements(i).ForceEditTextBox.Text = "65535"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
+                        ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
                         SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamUnsignedInt & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
@@ -89,10 +93,10 @@ Partial Public Class FormSerialWatchDecoder
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
-                        ' Int64 is used so that values beyond the 32-bit range can be compared
-                        ' without overflow before being clamped to -2147483648..2147483647.
-                        If Convert.ToInt64(ArrayElements(i).ForceEditTextBox.Text) > 2147483647 Then ArrayElements(i).ForceEditTextBox.Text = "2147483647"
-                        If Convert.ToInt64(ArrayElements(i).ForceEditTextBox.Text) < -2147483648 Then ArrayElements(i).ForceEditTextBox.Text = "-2147483648"
+                        ' Clamped to -2147483648..2147483647.
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 2147483647 Then ArrayElements(i).ForceEditTextBox.Text = "2147483647"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) < -2147483648 Then ArrayElements(i).ForceEditTextBox.Text = "-2147483648"
+                        ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
                         SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamLong & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
@@ -103,9 +107,10 @@ Partial Public Class FormSerialWatchDecoder
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
-                        ' 4294967295 does not fit in Int32, so the comparison uses Int64.
-                        If Convert.ToInt64(ArrayElements(i).ForceEditTextBox.Text) > 4294967295 Then ArrayElements(i).ForceEditTextBox.Text = "4294967295"
-                        If Convert.ToInt64(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
+                        ' Clamped to the 32-bit unsigned range 0..4294967295.
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 4294967295 Then ArrayElements(i).ForceEditTextBox.Text = "4294967295"
+                        If CDbl(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
+                        ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
                         SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamUnsignedLong & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If

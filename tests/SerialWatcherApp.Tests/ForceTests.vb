@@ -37,6 +37,22 @@ Public Class ForceTests
     End Sub
 
     <Fact>
+    Public Sub J6_PastedFractionOrHugeNumberIsRoundedAndClamped()
+        Using form = NewMainForm()
+            OpenPort(form)
+            CallPrivate(form, "Sub_DecoderWatchStream", "gg0;ab1;duty;1;0;'gg1;ac2;speed;123;0;'gg2;ae3;pos;1;0;'")
+            Dim elements As cRxElement() = GetField(form, "ArrayElements")
+            ' Pasted text, which the key filters never see.
+            elements(0).ForceEditTextBox.Text = "12.7"
+            Assert.Equal("<d:1:13>", Force(form, elements(0)))
+            elements(1).ForceEditTextBox.Text = "5000000000"
+            Assert.Equal("<i:2:32767>", Force(form, elements(1)))
+            elements(2).ForceEditTextBox.Text = "-1234.6"
+            Assert.Equal("<l:3:-1235>", Force(form, elements(2)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J6_FilterRulesOfEachType()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;ab1;a;1;0;'gg1;ad2;b;1;0;'gg2;ah3;c;x;0;'gg3;ai4;d;x;0;'")
