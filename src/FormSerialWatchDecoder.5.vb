@@ -276,7 +276,9 @@ Partial Public Class FormSerialWatchDecoder
         'Enable force bottom according to the presence of a text on the relatite textbox
         For xa = 0 To ArrayElements.Length - 1
             ' A Bool force button is always enabled because the checkbox always holds a value. The
-            ' other types need text in the textbox first.
+            ' other types need text in the textbox first. Each My.Resources image is a new copy, so
+            ' the button's previous one is released once it holds the next.
+            Dim OldImage As Image = ArrayElements(xa).ForceButton.Image
             If ArrayElements(xa).Type = cRxElement.TypeRxElement._Bool Then
                 ArrayElements(xa).ForceButton.Enabled = True
                 ArrayElements(xa).ForceButton.Image = My.Resources.thunder20x20
@@ -289,6 +291,7 @@ Partial Public Class FormSerialWatchDecoder
                     ArrayElements(xa).ForceButton.Image = My.Resources.thunder20x20
                 End If
             End If
+            OldImage.Dispose()
         Next
 
         'Update System variables
@@ -310,6 +313,9 @@ Partial Public Class FormSerialWatchDecoder
         ' erases it until this method runs again.
         drawing.DrawImage(bitmap1, New Point(0, 0))
         '----------------------
+        For Each resource As IDisposable In New IDisposable() {drawing, canvas, bitmap1, blackPen, blackPen2, fontNewText, FontBrushBlack, GrayFiller, GreenFiller, RedFiller}
+            resource.Dispose()
+        Next
 
     End Sub
 

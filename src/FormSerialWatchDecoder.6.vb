@@ -344,6 +344,9 @@ Partial Public Class FormSerialWatchDecoder
         ' is not a persistent paint: a repaint of Panel2 erases it until the next call.
         Dim g As Graphics = Panel2.CreateGraphics()
         g.DrawImage(myBitmap, New Point(0, 0))
+        For Each resource As IDisposable In New IDisposable() {g, myGraphic, myBitmap, wPen, wPen2, wFont, wSolidbrush, wSolidbrush1, wSolidbrush2, wSolidbrushCold}
+            resource.Dispose()
+        Next
 
     End Sub
     '---------------------------------------------------------------------------
@@ -403,6 +406,9 @@ Partial Public Class FormSerialWatchDecoder
         ' Drawn once onto Panel3. It is not repainted by the control itself.
         Dim g As Graphics = Panel3.CreateGraphics()
         g.DrawImage(myBitmap, New Point(0, 0))
+        For Each resource As IDisposable In New IDisposable() {g, myGraphic, myBitmap, wPen, wPen2, wFont, wSolidbrush, wSolidbrush1, wSolidbrush2, wSolidbrushCold}
+            resource.Dispose()
+        Next
     End Sub
 
     '---------------------------------------------------------------------------
