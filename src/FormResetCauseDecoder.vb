@@ -10,7 +10,7 @@ Public Class FormResetCauseDecoder
         ElseIf CDbl(TextMCUSR.Text) < 0 Then
             DisableChecks()
         Else
-            DecodeMCUSR(Convert.ToInt32(TextMCUSR.Text))
+            DecodeMCUSR(CInt(TextMCUSR.Text))
         End If
     End Sub
 

@@ -207,13 +207,14 @@ Public Class cSettings
         Encoder.CodeStreamAChar = "s"
     End Sub
     ''' <summary>
-    ''' Returns True only after every field has been read. A missing file or one with fewer than 58
+    ''' Returns True only after every field has been read. A missing file or one with fewer than 59
     ''' lines returns False without a message. Any exception shows a message box and returns False.
     ''' Fields are filled as they are read, so a failure part way leaves the earlier fields holding
     ''' file values and the later ones unchanged.
     ''' </summary>
     Public Function LoadSettingsFromFile(filename As String, Optional separatorstring As String = "|") As Boolean
         Dim linecount As Integer = 0
+        Dim objReader As System.IO.StreamReader = Nothing
         If IO.File.Exists(filename) Then
             Try
                 ' The whole file is read once just to count its lines, then opened again below for
@@ -221,13 +222,13 @@ Public Class cSettings
                 linecount = IO.File.ReadAllLines(filename).Length.ToString
                 ' A short file is rejected before any field is touched, so the current settings
                 ' stay as they are.
-                If linecount < 58 Then
+                If linecount < 59 Then
                     Return False
                 Else
                     ' Lines map to fields by position only. The label before the separator is
                     ' never compared with a field name, so this order must match
                     ' SaveSettingsToFile line for line.
-                    Dim objReader As New System.IO.StreamReader(filename)
+                    objReader = New System.IO.StreamReader(filename)
                     General.BaudRate = Convert.ToInt32(LIBS.Common.StringDeleteBefore(objReader.ReadLine, separatorstring, True))
                     General.UpdateIntervalMs = Convert.ToInt32(LIBS.Common.StringDeleteBefore(objReader.ReadLine, separatorstring, True))
                     General.TimeOutWatchTableStreamNotDetected = Convert.ToDouble(LIBS.Common.StringDeleteBefore(objReader.ReadLine, separatorstring, True))
@@ -304,6 +305,8 @@ Public Class cSettings
                 MsgBox("Load settings Failed!")
                 Return False
             Finally
+                ' A read that fails part way leaves the file open otherwise.
+                If objReader IsNot Nothing Then objReader.Close()
             End Try
         End If
 
