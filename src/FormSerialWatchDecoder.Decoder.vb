@@ -104,12 +104,12 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     ' Only the exact text "0" gives False. Every other value, including an empty
-                    ' one or "00", gives True. Value and _ReadOnly hold the strings "True" and
-                    ' "False", not Boolean values.
+                    ' one or "00", gives True. Value holds the string "True" or "False", and
+                    ' _ReadOnly a Boolean.
                     If (sTempValue = "0") Then
-                        ArrayElements(j).Value = CStr("False")
+                        ArrayElements(j).Value = "False"
                     Else
-                        ArrayElements(j).Value = CStr("True")
+                        ArrayElements(j).Value = "True"
                     End If
                     'update readonly flag
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
@@ -117,9 +117,9 @@ Partial Public Class FormSerialWatchDecoder
                     ' The same rule applies to the flag: only "0" leaves the element writable, and
                     ' an empty flag makes it read-only.
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamByte)) Then
@@ -167,7 +167,7 @@ Partial Public Class FormSerialWatchDecoder
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     '*** change 02/02/2019 begin ***
                     If (IsNumeric(sTempValue)) Then
-                        ArrayElements(j).Value = CStr(sTempValue)
+                        ArrayElements(j).Value = sTempValue
                     Else
                         ' Any text that IsNumeric rejects, including an empty field, is stored as
                         ' the text of Double.NaN formatted in the current culture, and the Byte
@@ -182,9 +182,9 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamInt)) Then
@@ -223,7 +223,7 @@ Partial Public Class FormSerialWatchDecoder
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     '*** change 02/02/2019 begin ***
                     If (IsNumeric(sTempValue)) Then
-                        ArrayElements(j).Value = CStr(sTempValue)
+                        ArrayElements(j).Value = sTempValue
                     Else
                         ' This follows the same rule as for Byte: the text is not range-checked,
                         ' and a rejected value stores the NaN text and raises the Int flag.
@@ -235,9 +235,9 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamUnsignedInt)) Then
@@ -274,7 +274,7 @@ Partial Public Class FormSerialWatchDecoder
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     '*** change 02/02/2019 begin ***
                     If (IsNumeric(sTempValue)) Then
-                        ArrayElements(j).Value = CStr(sTempValue)
+                        ArrayElements(j).Value = sTempValue
                     Else
                         ' This follows the same rule as for Byte and raises the UnsignedInt flag.
                         ' IsNumeric accepts a negative sign, so a negative value passes unchanged.
@@ -286,9 +286,9 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamLong)) Then
@@ -325,7 +325,7 @@ Partial Public Class FormSerialWatchDecoder
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     '*** change 02/02/2019 begin ***
                     If (IsNumeric(sTempValue)) Then
-                        ArrayElements(j).Value = CStr(sTempValue)
+                        ArrayElements(j).Value = sTempValue
                     Else
                         ' This follows the same rule as for Byte and raises the Long flag.
                         ArrayElements(j).Value = CStr(Double.NaN)
@@ -336,9 +336,9 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamUnsignedLong)) Then
@@ -375,7 +375,7 @@ Partial Public Class FormSerialWatchDecoder
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     '*** change 02/02/2019 begin ***
                     If (IsNumeric(sTempValue)) Then
-                        ArrayElements(j).Value = CStr(sTempValue)
+                        ArrayElements(j).Value = sTempValue
                     Else
                         ' This follows the same rule as for Byte and raises the UnsignedLong flag.
                         ArrayElements(j).Value = CStr(Double.NaN)
@@ -386,9 +386,9 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamFloat)) Then
@@ -425,7 +425,7 @@ Partial Public Class FormSerialWatchDecoder
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     '*** change 02/02/2019 begin ***
                     If (IsNumeric(sTempValue)) Then
-                        ArrayElements(j).Value = CStr(sTempValue)
+                        ArrayElements(j).Value = sTempValue
                     Else
                         ' This follows the same rule as for Byte and raises the Float flag.
                         ' Whether a comma or a point is accepted as the decimal mark depends on
@@ -438,9 +438,9 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamChar)) Then
@@ -476,14 +476,14 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     ' Char values are stored as sent, with no numeric check and no decoder flag.
                     ' Errors for this type come only from the error codes scanned after the loop.
-                    ArrayElements(j).Value = CStr(LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True))
+                    ArrayElements(j).Value = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     'update readonly flag
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamAChar)) Then
@@ -518,14 +518,14 @@ Partial Public Class FormSerialWatchDecoder
                     'update value
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     ' AChar values are also stored as sent, without any check.
-                    ArrayElements(j).Value = CStr(LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True))
+                    ArrayElements(j).Value = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     'update readonly flag
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamFlashString)) Then
@@ -560,14 +560,14 @@ Partial Public Class FormSerialWatchDecoder
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     ' FlashString values are stored as sent, and the read-only flag below is still
                     ' read.
-                    ArrayElements(j).Value = CStr(LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True))
+                    ArrayElements(j).Value = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     'update readonly flag
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     sTempValue = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
                     If (sTempValue = "0") Then
-                        ArrayElements(j)._ReadOnly = CStr("False")
+                        ArrayElements(j)._ReadOnly = False
                     Else
-                        ArrayElements(j)._ReadOnly = CStr("True")
+                        ArrayElements(j)._ReadOnly = True
                     End If
 
                 ElseIf (ElementCode.Contains(Settings.Active.Decoder.CodeStreamText)) Then
@@ -604,7 +604,7 @@ Partial Public Class FormSerialWatchDecoder
                     ArrayElements(j).Name = "" 'not displayed element
                     'update value
                     sTempLine = LIBS.Common.StringDeleteBefore(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
-                    ArrayElements(j).Value = CStr(LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True))
+                    ArrayElements(j).Value = LIBS.Common.StringDeleteAfter(sTempLine, Settings.Active.Decoder.CodeStreamFieldSeparator, True)
 
                 Else
                     ' A record whose type field matches no code is counted in nTotal but in no

@@ -174,7 +174,7 @@ Partial Public Class FormSerialWatchDecoder
                             If Not GlobalVar.ErrorScanDetected Then
                                 'draw text description
                                 canvas.DrawString(ArrayElements(xa).Name, fontNewText, FontBrushBlack, New Point(HPositionRelative, VPositionRelative))
-                                canvas.DrawString(Convert.ToString(ArrayElements(xa).Value), fontNewText, FontBrushBlack, New Point(HPositionRelative + Column2, VPositionRelative))
+                                canvas.DrawString(ArrayElements(xa).Value, fontNewText, FontBrushBlack, New Point(HPositionRelative + Column2, VPositionRelative))
                                 canvas.DrawLine(blackPen, New Point(HPositionRelative, VPositionRelative + VpositionText), New Point(HPositionRelative + ElementsStatList_Width, VPositionRelative + VpositionText))
                                 ' Add force textbox to the control panel
                                 If Not ArrayElements(xa)._ReadOnly Then
@@ -214,7 +214,7 @@ Partial Public Class FormSerialWatchDecoder
                             If Not GlobalVar.ErrorScanDetected Then
                                 'draw text description
                                 canvas.DrawString(ArrayElements(xa).Name, fontNewText, FontBrushBlack, New Point(HPositionRelative, VPositionRelative))
-                                canvas.DrawString(Convert.ToString(ArrayElements(xa).Value), fontNewText, FontBrushBlack, New Point(HPositionRelative + Column2, VPositionRelative))
+                                canvas.DrawString(ArrayElements(xa).Value, fontNewText, FontBrushBlack, New Point(HPositionRelative + Column2, VPositionRelative))
                                 canvas.DrawLine(blackPen, New Point(HPositionRelative, VPositionRelative + VpositionText), New Point(HPositionRelative + ElementsStatList_Width, VPositionRelative + VpositionText))
                             End If
                         Case cRxElement.TypeRxElement._Text
@@ -237,7 +237,7 @@ Partial Public Class FormSerialWatchDecoder
                                 '-----------------------------------
                                 If ArrayElements(xa).Value <> Settings.Active.Decoder.CodeStreamEmptySpace Then
                                     'draw text description
-                                    canvas.DrawString(Convert.ToString(ArrayElements(xa).Value), fontNewText, FontBrushBlack, New Point(HPositionRelative, VPositionRelative))
+                                    canvas.DrawString(ArrayElements(xa).Value, fontNewText, FontBrushBlack, New Point(HPositionRelative, VPositionRelative))
                                     canvas.DrawLine(blackPen, New Point(HPositionRelative, VPositionRelative + VpositionText), New Point(HPositionRelative + ElementsStatList_Width, VPositionRelative + VpositionText))
                                 End If
                             End If

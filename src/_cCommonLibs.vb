@@ -77,8 +77,7 @@ Public Class _cCommonLibs
 
     Public Function RoundDouble(ByVal x As Double, ByVal numberOfDecimals As Integer) As Double
         Dim multx As Double = 10 ^ numberOfDecimals
-        Dim intermed As Double = Convert.ToDouble(Convert.ToInt64(x * multx))
-        Return intermed / multx
+        Return Convert.ToInt64(x * multx) / multx
     End Function
 
     Public Function GetBiosSerialNumber() As String
@@ -128,12 +127,9 @@ Public Class _cCommonLibs
 
     Public Function RandomNumberGeneration(ByVal n_lowerbound As Integer, ByVal n_upperbound As Integer) As Integer
         Randomize()
-        Dim RndVal As Decimal = Math.Round(CInt(Math.Floor((n_upperbound - n_lowerbound + 1) * Rnd())) + n_lowerbound)
-        Dim RndValDbl As Double = RndVal
-        Limits(RndValDbl, n_lowerbound, n_upperbound)
-        RndVal = RndValDbl
-        Dim RndValInt As Integer = CInt(RndVal)
-        Return RndValInt
+        Dim RndVal As Double = CInt(Math.Floor((n_upperbound - n_lowerbound + 1) * Rnd())) + n_lowerbound
+        Limits(RndVal, n_lowerbound, n_upperbound)
+        Return CInt(RndVal)
     End Function
 
 End Class

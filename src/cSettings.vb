@@ -219,7 +219,7 @@ Public Class cSettings
             Try
                 ' The whole file is read once just to count its lines, then opened again below for
                 ' the actual reading.
-                linecount = IO.File.ReadAllLines(filename).Length.ToString
+                linecount = IO.File.ReadAllLines(filename).Length
                 ' A short file is rejected before any field is touched, so the current settings
                 ' stay as they are.
                 If linecount < 59 Then
