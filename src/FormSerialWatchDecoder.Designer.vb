@@ -38,7 +38,7 @@ Partial Class FormSerialWatchDecoder
         Me.LabelLicese = New System.Windows.Forms.Label()
         Me.ButtonLicense = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AdvancedMonitorStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LicenseStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -310,19 +310,19 @@ Partial Class FormSerialWatchDecoder
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CloseToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1264, 24)
         Me.MenuStrip1.TabIndex = 36
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'CloseToolStripMenuItem
+        'FileToolStripMenuItem
         '
-        Me.CloseToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsStripMenuItem, Me.AdvancedMonitorStripMenuItem, Me.LicenseStripMenuItem, Me.AboutStripMenuItem, Me.ExitStripMenuItem})
-        Me.CloseToolStripMenuItem.Name = "CloseToolStripMenuItem"
-        Me.CloseToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
-        Me.CloseToolStripMenuItem.Text = "File"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsStripMenuItem, Me.AdvancedMonitorStripMenuItem, Me.LicenseStripMenuItem, Me.AboutStripMenuItem, Me.ExitStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
         '
         'SettingsStripMenuItem
         '

@@ -26,7 +26,7 @@ Partial Public Class FormSerialWatchDecoder
         Dim wSolidbrush As New SolidBrush(Color.Black)
         Dim wSolidbrush1 As New SolidBrush(Color.LightGray)
         Dim wSolidbrush2 As New SolidBrush(Color.FromArgb(0, 192, 0))
-        Dim wSolidbrushCold As New SolidBrush(Color.Red)
+        Dim wSolidbrushRed As New SolidBrush(Color.Red)
         Dim myBitmap As New Bitmap(Panel2.Width, Panel2.Height)
         Dim myGraphic As Graphics = Graphics.FromImage(myBitmap)
 
@@ -43,7 +43,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map BOOL: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map BOOL: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map BOOL: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             ' Only a drawn message advances the row, so the order of these blocks is the order on
             ' screen and no gaps are left. Rows past the bitmap height, which is Panel2's height,
@@ -55,7 +55,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map BOOL: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map BOOL: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map BOOL: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -65,7 +65,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map BYTE: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map BYTE: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map BYTE: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -74,7 +74,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("Decoded BYTE: NaN", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("Decoded BYTE: NaN", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("Decoded BYTE: NaN", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -83,7 +83,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map BYTE: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map BYTE: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map BYTE: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -94,7 +94,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map INT: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map INT: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map INT: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -102,7 +102,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("Decoded INT: NaN", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("Decoded INT: NaN", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("Decoded INT: NaN", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -110,7 +110,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map INT: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map INT: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map INT: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -120,7 +120,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map UNSIGNED INT: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map UNSIGNED INT: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map UNSIGNED INT: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -128,7 +128,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("Decoded UNSIGNED INT: NaN", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("Decoded UNSIGNED INT: NaN", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("Decoded UNSIGNED INT: NaN", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -137,7 +137,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map UNSIGNED INT: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map UNSIGNED INT: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map UNSIGNED INT: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -147,7 +147,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map LONG: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map LONG: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map LONG: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -155,7 +155,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("Decoded LONG: NaN", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("Decoded LONG: NaN", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("Decoded LONG: NaN", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -163,7 +163,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map LONG: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map LONG: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map LONG: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -173,7 +173,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map UNSIGNED LONG: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map UNSIGNED LONG: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map UNSIGNED LONG: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -181,7 +181,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("Decoded UNSIGNED LONG: NaN", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("Decoded UNSIGNED LONG: NaN", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("Decoded UNSIGNED LONG: NaN", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -189,7 +189,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map UNSIGNED LONG: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map UNSIGNED LONG: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map UNSIGNED LONG: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -200,7 +200,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map FLOAT: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map FLOAT: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map FLOAT: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -209,7 +209,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("Decoded FLOAT: NaN", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("Decoded FLOAT: NaN", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("Decoded FLOAT: NaN", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -217,7 +217,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-FLOAT: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-FLOAT: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-FLOAT: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -227,7 +227,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-CHAR: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-CHAR: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-CHAR: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -237,7 +237,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-CHAR: Invalid character detected", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-CHAR: Invalid character detected", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-CHAR: Invalid character detected", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -246,7 +246,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-CHAR: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-CHAR: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-CHAR: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -256,7 +256,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-ACHAR: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-ACHAR: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-ACHAR: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -264,7 +264,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-ACHAR: Invalid character detected", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-ACHAR: Invalid character detected", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-ACHAR: Invalid character detected", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -273,7 +273,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-ACHAR: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-ACHAR: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-ACHAR: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -283,7 +283,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-FLASHSTRING: Invalid name", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-FLASHSTRING: Invalid name", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-FLASHSTRING: Invalid name", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -291,7 +291,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-FLASHSTRING: Invalid character detected", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-FLASHSTRING: Invalid character detected", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-FLASHSTRING: Invalid character detected", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -300,7 +300,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-FLASHSTRING: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-FLASHSTRING: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-FLASHSTRING: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -310,7 +310,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-TEXT: Invalid character detected", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-TEXT: Invalid character detected", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-TEXT: Invalid character detected", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -319,7 +319,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("IDE Map-TEXT: Limit exceeded", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("IDE Map-TEXT: Limit exceeded", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("IDE Map-TEXT: Limit exceeded", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -329,7 +329,7 @@ Partial Public Class FormSerialWatchDecoder
             If LIBS.StdClocks.clock2s = True Then
                 myGraphic.DrawString("App demo limit reached, please license!", wFont, wSolidbrush, New Point(X_ERROR, Y_ERROR))
             Else
-                myGraphic.DrawString("App demo limit reached, please license!", wFont, wSolidbrushCold, New Point(X_ERROR, Y_ERROR))
+                myGraphic.DrawString("App demo limit reached, please license!", wFont, wSolidbrushRed, New Point(X_ERROR, Y_ERROR))
             End If
             Y_ERROR += H_ERROR
         End If
@@ -344,7 +344,7 @@ Partial Public Class FormSerialWatchDecoder
         ' is not a persistent paint: a repaint of Panel2 erases it until the next call.
         Dim g As Graphics = Panel2.CreateGraphics()
         g.DrawImage(myBitmap, New Point(0, 0))
-        For Each resource As IDisposable In New IDisposable() {g, myGraphic, myBitmap, wPen, wPen2, wFont, wSolidbrush, wSolidbrush1, wSolidbrush2, wSolidbrushCold}
+        For Each resource As IDisposable In New IDisposable() {g, myGraphic, myBitmap, wPen, wPen2, wFont, wSolidbrush, wSolidbrush1, wSolidbrush2, wSolidbrushRed}
             resource.Dispose()
         Next
 
@@ -366,7 +366,7 @@ Partial Public Class FormSerialWatchDecoder
         Dim wSolidbrush As New SolidBrush(Color.Black)
         Dim wSolidbrush1 As New SolidBrush(Color.LightGray)
         Dim wSolidbrush2 As New SolidBrush(Color.FromArgb(0, 192, 0))
-        Dim wSolidbrushCold As New SolidBrush(Color.Red)
+        Dim wSolidbrushRed As New SolidBrush(Color.Red)
         Dim myBitmap As New Bitmap(Panel3.Width, Panel3.Height)
         Dim myGraphic As Graphics = Graphics.FromImage(myBitmap)
 
@@ -406,7 +406,7 @@ Partial Public Class FormSerialWatchDecoder
         ' Drawn once onto Panel3. It is not repainted by the control itself.
         Dim g As Graphics = Panel3.CreateGraphics()
         g.DrawImage(myBitmap, New Point(0, 0))
-        For Each resource As IDisposable In New IDisposable() {g, myGraphic, myBitmap, wPen, wPen2, wFont, wSolidbrush, wSolidbrush1, wSolidbrush2, wSolidbrushCold}
+        For Each resource As IDisposable In New IDisposable() {g, myGraphic, myBitmap, wPen, wPen2, wFont, wSolidbrush, wSolidbrush1, wSolidbrush2, wSolidbrushRed}
             resource.Dispose()
         Next
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class FormSerialWatchDecoder
         ' INT. The text left after that label is sent as the id field. Every frame is built as
         ' Start, type code, separator, id, separator, value, End.
         Dim i As Integer
-        Dim stringa As String
+        Dim TypeLabel As String
 
         ' With the port closed, only the error label changes and nothing is sent. Calling
         ' SerialPort.Write on a closed port would throw InvalidOperationException.
@@ -24,26 +24,26 @@ Partial Public Class FormSerialWatchDecoder
 
         ' Clears any earlier error message once the port is found open.
         Label8.Visible = False
-        stringa = Common.StringDeleteAfter(sender.Name, "_", True)
-        Select Case stringa
+        TypeLabel = Common.StringDeleteAfter(sender.Name, "_", True)
+        Select Case TypeLabel
 
         Case "BOOL"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "BOOL_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "BOOL_", True)
             ' The loop does not stop at the first match, so if two elements share a button name,
             ' one frame is sent for each.
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     ' The checkbox state is sent as "1" when checked and "0" when unchecked.
                     If ArrayElements(i).ForceEditCheckBox.Checked = True Then
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamBool & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & "1" & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamBool & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & "1" & Settings.Active.Encoder.CodeStreamEnd)
                     Else
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamBool & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & "0" & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamBool & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & "0" & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "BYTE"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "BYTE_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "BYTE_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     ' Empty or non-numeric text sends nothing. Out-of-range values are clamped in
@@ -55,13 +55,13 @@ Partial Public Class FormSerialWatchDecoder
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 255 Then ArrayElements(i).ForceEditTextBox.Text = "255"
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
                         ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamByte & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamByte & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "INT"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "INT_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "INT_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
@@ -69,13 +69,13 @@ Partial Public Class FormSerialWatchDecoder
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 32767 Then ArrayElements(i).ForceEditTextBox.Text = "32767"
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) < -32768 Then ArrayElements(i).ForceEditTextBox.Text = "-32768"
                         ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamInt & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamInt & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "UNSIGNEDINT"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "UNSIGNEDINT_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "UNSIGNEDINT_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
@@ -83,13 +83,13 @@ Partial Public Class FormSerialWatchDecoder
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 65535 Then ArrayElements(i).ForceEditTextBox.Text = "65535"
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
                         ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamUnsignedInt & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamUnsignedInt & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "LONG"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "LONG_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "LONG_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
@@ -97,13 +97,13 @@ Partial Public Class FormSerialWatchDecoder
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 2147483647 Then ArrayElements(i).ForceEditTextBox.Text = "2147483647"
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) < -2147483648 Then ArrayElements(i).ForceEditTextBox.Text = "-2147483648"
                         ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamLong & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamLong & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "UNSIGNEDLONG"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "UNSIGNEDLONG_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "UNSIGNEDLONG_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And IsNumeric(ArrayElements(i).ForceEditTextBox.Text) Then
@@ -111,41 +111,41 @@ Partial Public Class FormSerialWatchDecoder
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) > 4294967295 Then ArrayElements(i).ForceEditTextBox.Text = "4294967295"
                         If CDbl(ArrayElements(i).ForceEditTextBox.Text) < 0 Then ArrayElements(i).ForceEditTextBox.Text = "0"
                         ArrayElements(i).ForceEditTextBox.Text = CStr(Math.Round(CDbl(ArrayElements(i).ForceEditTextBox.Text)))
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamUnsignedLong & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamUnsignedLong & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "FLOAT"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "FLOAT_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "FLOAT_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     ' A lone "." is rejected along with empty text. The result of Sub_calcfloatlim
                     ' is written back to the box and is what gets sent.
                     If ArrayElements(i).ForceEditTextBox.Text <> "" And ArrayElements(i).ForceEditTextBox.Text <> "." Then
                         ArrayElements(i).ForceEditTextBox.Text = Sub_calcfloatlim(ArrayElements(i).ForceEditTextBox.Text)
-                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamFloat & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                        SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamFloat & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                     End If
                 End If
             Next i
 
         Case "CHAR"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "CHAR_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "CHAR_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     ' Only the first character is kept, so "abc" is sent as "a". Empty text is not
                     ' rejected and sends an empty value field.
                     If ArrayElements(i).ForceEditTextBox.TextLength > 1 Then ArrayElements(i).ForceEditTextBox.Text = ArrayElements(i).ForceEditTextBox.Text.Chars(0)
-                    SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamChar & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                    SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamChar & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                 End If
             Next i
 
         Case "ACHAR"
-            Dim stringa2 = Common.StringDeleteBefore(sender.Name, "ACHAR_", True)
+            Dim ElementId = Common.StringDeleteBefore(sender.Name, "ACHAR_", True)
             For i = 0 To ArrayElements.Length - 1
                 If ArrayElements(i).ForceButton.Name = sender.Name Then
                     ' The text is sent exactly as typed, with no length or content check here.
-                    SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamAChar & Settings.Active.Encoder.CodeStreamFieldSeparator & stringa2 & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
+                    SerialPort.Write(Settings.Active.Encoder.CodeStreamStart & Settings.Active.Encoder.CodeStreamAChar & Settings.Active.Encoder.CodeStreamFieldSeparator & ElementId & Settings.Active.Encoder.CodeStreamFieldSeparator & ArrayElements(i).ForceEditTextBox.Text & Settings.Active.Encoder.CodeStreamEnd)
                 End If
             Next i
         End Select

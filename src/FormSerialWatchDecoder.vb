@@ -17,7 +17,7 @@ Partial Public Class FormSerialWatchDecoder
     Friend WithEvents LabelLicese As System.Windows.Forms.Label
     Friend WithEvents ButtonLicense As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AdvancedMonitorStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LicenseStripMenuItem As System.Windows.Forms.ToolStripMenuItem
