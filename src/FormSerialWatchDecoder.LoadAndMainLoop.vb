@@ -1,4 +1,3 @@
-Imports LIBS = SerialWatcherApp.LIBS
 Imports System.ComponentModel
 Imports System
 Imports System.IO.Ports

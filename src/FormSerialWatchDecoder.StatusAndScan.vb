@@ -1,6 +1,5 @@
 Imports System.IO.Ports
 Imports System.Math
-Imports LIBS
 Imports Microsoft.Win32
 
 Partial Public Class FormSerialWatchDecoder
