@@ -7,7 +7,7 @@ Public Class DecoderTests
     End Function
 
     <Fact>
-    Public Sub J3_FrameFromThePortFillsTheTableAndCountsWithTheDemoLimit()
+    Public Sub FrameFromThePortFillsTheTableAndCountsWithTheDemoLimit()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_ScanSerialPorts")
             form.ComboBoxPortNames.Text = ProgramPort
@@ -30,7 +30,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J4_ErrorCodesAndNonNumbersSetTheirFlagsAndACleanFrameNone()
+    Public Sub ErrorCodesAndNonNumbersSetTheirFlagsAndACleanFrameNone()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;ag1;temp;abc;0;'gg1;ac2;speed;12;0;'ch'dc'")
             Dim flags = Errors(form)
@@ -46,7 +46,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J4_DemoLimitAloneIsAnError()
+    Public Sub DemoLimitAloneIsAnError()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;aa1;a;1;0;'gg1;aa2;b;1;0;'gg2;aa3;c;1;0;'")
             Assert.True(Errors(form)._LicenseLimitOvercomed)
@@ -55,7 +55,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J5_NoFrameWithinTheTimeoutSetsTheStreamErrorAndClosesThePort()
+    Public Sub NoFrameWithinTheTimeoutSetsTheStreamErrorAndClosesThePort()
         Using form = NewMainForm()
             Settings.Active.General.TimeOutWatchTableStreamNotDetected = 1
             Timer.t1._Stop()
@@ -74,7 +74,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J5_TextThatNeverFramesAfterAFrameTimesOutAndIsDropped()
+    Public Sub TextThatNeverFramesAfterAFrameTimesOutAndIsDropped()
         Using form = NewMainForm()
             Settings.Active.General.TimeOutWatchTableStreamNotDetected = 1
             Timer.t1._Stop()
@@ -100,7 +100,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J5_PortThatFailsToOpenShowsTheWiringError()
+    Public Sub PortThatFailsToOpenShowsTheWiringError()
         Using form = NewMainForm()
             ' The pseudo-terminal takes no custom baud rate, so Open throws.
             Settings.Active.General.BaudRate = 12345
@@ -119,7 +119,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J9_MonitorSplitsALongRecordListAtALineBreak()
+    Public Sub MonitorSplitsALongRecordListAtALineBreak()
         Using form = NewMainForm()
             Dim records = Enumerable.Range(0, 50).Select(Function(i) "gg" & i & ";aa" & i & ";v" & i & ";1;0;'").ToArray()
             CallPrivate(form, "Sub_DecoderWatchStream", String.Concat(records))
@@ -130,7 +130,7 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Public Sub J9_MonitorOpenedByItsButtonHoldsTheDecodedRecords()
+    Public Sub MonitorOpenedByItsButtonHoldsTheDecodedRecords()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;aa1;led;1;0;'gg1;ac2;speed;123;0;'")
             Dim records = ""

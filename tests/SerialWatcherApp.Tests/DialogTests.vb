@@ -8,7 +8,7 @@ Public Class SettingsTests
     End Function
 
     <Fact>
-    Public Sub J10_SaveRestoreDefaultsAndLoadFromFile()
+    Public Sub SaveRestoreDefaultsAndLoadFromFile()
         Using form = OpenSettings()
             form.ComboBoxBaudRate.Text = "9600"
             form.TextBoxRxIDStart.Text = "@#x*"
@@ -26,7 +26,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub J10_FileTooShortIsRefusedAndChangesNothing()
+    Public Sub FileTooShortIsRefusedAndChangesNothing()
         NewMainForm()
         File.WriteAllLines("config.info", {"General BaudRate |9600", "General UpdateIntervalMs |50"})
         Assert.False(Settings.Active.LoadSettingsFromFile("config.info", "|"))
@@ -34,7 +34,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub J10_OkAppliesTheEditedValuesWithinTheirLimitsAndCancelDiscards()
+    Public Sub OkAppliesTheEditedValuesWithinTheirLimitsAndCancelDiscards()
         Using form = OpenSettings()
             form.ComboBoxBaudRate.Text = "57600"
             CallPrivate(form, "ButtonCancel_Click", form, EventArgs.Empty)
@@ -56,7 +56,7 @@ End Class
 Public Class ResetCauseDecoderTests
 
     <Fact>
-    Public Sub J11_ValueTicksItsBitsAndTickingAddsTheWeight()
+    Public Sub ValueTicksItsBitsAndTickingAddsTheWeight()
         Using form As New FormResetCauseDecoder()
             Dim boxes = {form.CheckMCUSR0, form.CheckMCUSR1, form.CheckMCUSR2, form.CheckMCUSR3}
             form.TextMCUSR.Text = "5"
@@ -76,7 +76,7 @@ End Class
 Public Class LicenceDialogTests
 
     <Fact>
-    Public Sub J13_LicenceStatusShowsDemoModeTheMissingFileAndTheLimit()
+    Public Sub LicenceStatusShowsDemoModeTheMissingFileAndTheLimit()
         Using form = NewMainForm()
             Dim status = ""
             Dim deletable = True
@@ -107,7 +107,7 @@ Public Class LicenceDialogTests
     End Function
 
     <Fact>
-    Public Sub J14_IncompleteDataIsRefused()
+    Public Sub IncompleteDataIsRefused()
         NewMainForm()
         For Each form In {NewRequest("Al", "mario@rossi.example"), NewRequest("Mario", "mario@rossi.")}
             Dim shown = Answering(Sub() CallPrivate(form, "ButtonGenerateLicenseRequest_Click", form, EventArgs.Empty))
@@ -116,7 +116,7 @@ Public Class LicenceDialogTests
     End Sub
 
     <Fact>
-    Public Sub J14_RequestFileHoldsTheTypedDataAndThisPcCode()
+    Public Sub RequestFileHoldsTheTypedDataAndThisPcCode()
         NewMainForm()
         Dim request = Path.GetFullPath("request.swareq")
         Using form = NewRequest("Mario", "mario@rossi.example")
@@ -134,7 +134,7 @@ Public Class LicenceDialogTests
     End Sub
 
     <Fact>
-    Public Sub J16_DeleteRemovesTheLicenceFile()
+    Public Sub DeleteRemovesTheLicenceFile()
         NewMainForm()
         File.WriteAllText("license.swalic", "this is no licence")
         Release.license.LoadDataFromLicenseFile()
@@ -153,7 +153,7 @@ End Class
 Public Class AboutTests
 
     <Fact>
-    Public Sub J17_AboutShowsTheReleaseData()
+    Public Sub AboutShowsTheReleaseData()
         Using form = NewMainForm()
             Dim about = ""
             Answering(Sub() CallPrivate(form, "ButtonAbout_Click", form, EventArgs.Empty),

@@ -14,7 +14,7 @@ Public Class ForceTests
     End Function
 
     <Fact>
-    Public Sub J6_TypingIsFilteredAndTheForceFrameHoldsWhatTheTypeAllows()
+    Public Sub TypingIsFilteredAndTheForceFrameHoldsWhatTheTypeAllows()
         Using form = NewMainForm()
             OpenPort(form)
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;aa1;led;0;0;'gg1;ac2;speed;123;0;'gg2;ag3;temp;1.5;0;'")
@@ -37,7 +37,7 @@ Public Class ForceTests
     End Sub
 
     <Fact>
-    Public Sub J6_PastedFractionOrHugeNumberIsRoundedAndClamped()
+    Public Sub PastedFractionOrHugeNumberIsRoundedAndClamped()
         Using form = NewMainForm()
             OpenPort(form)
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;ab1;duty;1;0;'gg1;ac2;speed;123;0;'gg2;ae3;pos;1;0;'")
@@ -53,7 +53,7 @@ Public Class ForceTests
     End Sub
 
     <Fact>
-    Public Sub J6_FilterRulesOfEachType()
+    Public Sub FilterRulesOfEachType()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;ab1;a;1;0;'gg1;ad2;b;1;0;'gg2;ah3;c;x;0;'gg3;ai4;d;x;0;'")
             Dim elements As cRxElement() = GetField(form, "ArrayElements")
@@ -81,7 +81,7 @@ Public Class ForceTests
     End Sub
 
     <Fact>
-    Public Sub J6_ForceWithThePortClosedShowsAnError()
+    Public Sub ForceWithThePortClosedShowsAnError()
         Using form = NewMainForm()
             CallPrivate(form, "Sub_DecoderWatchStream", "gg0;aa1;led;0;0;'")
             Dim elements As cRxElement() = GetField(form, "ArrayElements")

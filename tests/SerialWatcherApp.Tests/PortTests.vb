@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices
 Public Class PortTests
 
     <Fact>
-    Public Sub J2_PortListHasAnEmptyEntryAndTheMachinePortsAndKeepsAPresentChoice()
+    Public Sub PortListHasAnEmptyEntryAndTheMachinePortsAndKeepsAPresentChoice()
         Using form = NewMainForm()
             SetField(form, "SelectedSerialPort", ProgramPort)
             CallPrivate(form, "Sub_ScanSerialPorts")
@@ -15,7 +15,7 @@ Public Class PortTests
     End Sub
 
     <Fact>
-    Public Sub J7_PauseClosesThePortAndContinueReopensIt()
+    Public Sub PauseClosesThePortAndContinueReopensIt()
         Using form = NewMainForm()
             OpenPort(form)
             CallPrivate(form, "ButtonPause_Click", form, EventArgs.Empty)
@@ -31,7 +31,7 @@ Public Class PortTests
     End Sub
 
     <Fact>
-    Public Sub J7_AutomaticContinueEndsThePauseWhenItsTimeIsUp()
+    Public Sub AutomaticContinueEndsThePauseWhenItsTimeIsUp()
         Using form = NewMainForm()
             Settings.Active.General.EnableAutomaticContinueAfterPause = True
             Settings.Active.General.TimeUnpauseApplication = 1
@@ -50,7 +50,7 @@ Public Class PortTests
     End Sub
 
     <Fact>
-    Public Sub J8_CommandFilePausesOnlyOnCmdPause()
+    Public Sub CommandFilePausesOnlyOnCmdPause()
         Using form = NewMainForm()
             Dim readCommands = Sub()
                                    SetField(form, "IO_File_Try_CNT", 1000)
@@ -77,7 +77,7 @@ Public Class PortTests
     Private Declare Function close Lib "libc" (fd As Integer) As Integer
 
     <Fact>
-    Public Sub J12_RestartMcuPulsesDtrThenRts()
+    Public Sub RestartMcuPulsesDtrThenRts()
         Using form = NewMainForm()
             OpenPort(form)
             ' The modem-line stand-in reports each line change on standard error.

@@ -1,7 +1,7 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub J1_StartWithoutFilesRunsInDemoModeOnDefaultSettings()
+    Public Sub StartWithoutFilesRunsInDemoModeOnDefaultSettings()
         NewMainForm()
         Settings.Active = New cSettings()
         Using form As New FormSerialWatchDecoder()
@@ -26,7 +26,7 @@ Public Class LicenceFileTests
     End Function
 
     <Fact>
-    Public Sub J15_CorruptedLicenceFileKeepsDemoMode()
+    Public Sub CorruptedLicenceFileKeepsDemoMode()
         NewMainForm()
         File.WriteAllText("license.swalic", "this is no licence")
         Assert.Equal({"License data file is corrupted", "Application runs in Demo mode!"}, StartMessages())
@@ -35,7 +35,7 @@ Public Class LicenceFileTests
     End Sub
 
     <Fact>
-    Public Sub J15_LicenceFileOfAnotherPcKeepsDemoModeAndShowsBothCodes()
+    Public Sub LicenceFileOfAnotherPcKeepsDemoModeAndShowsBothCodes()
         NewMainForm()
         Dim key = Release.license.crypto_key_3des
         Dim data = String.Join(vbCrLf, {"Mario", "Rossi", "01/01/1980", "RSSMRA80", "mario@rossi.example", "bios", "maker", "os",
@@ -55,7 +55,7 @@ End Class
 Public Class ExitTests
 
     <Fact>
-    Public Sub J18_ExitClosesTheWindowAndThePort()
+    Public Sub ExitClosesTheWindowAndThePort()
         Using form = NewMainForm()
             Answering(Sub() form.Show())
             OpenPort(form)
